@@ -27,14 +27,15 @@ Public Class Property2D
         Call Newton()
     End Sub
 
-    Public Sub Get_z(ByVal timee As Double, ByVal x As Integer, ByVal scaleH As Double, ByVal k As Double)
+    Public Function Get_z(ByVal timee As Double, ByVal x As Integer, ByVal scaleH As Double, ByVal k As Double) As Double
         Dim xx As Double
         Dim omega As Double
         Dim z As Double
         omega = 2 * Math.PI / T
         xx = x / 10
         z = H / 2 * Math.Cos(k * xx - omega * timee + eps)
-    End Sub
+        Return z
+    End Function
 
     Public Sub Newton()
         Dim g As Double

@@ -58,11 +58,12 @@ public partial class MainPage : ContentPage
 			Newton();
 		}
 
-		public void Get_z(double timee,int x,double scaleH,double k)
+		public double Get_z(double timee,int x,double scaleH,double k)
 		{
 			double x1 = x/10.0;
 			double w = 2*Math.PI/T;
 			double height = H/2*Math.Cos(k*x1-w*timee+eps);
+			return height;
 		}
 
 		public void Newton()

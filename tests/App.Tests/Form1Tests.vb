@@ -1,0 +1,45 @@
+Namespace Dispersion
+Public Class Form1Tests
+    Private Shared Function Press(form As Form1, button As String) As Form1
+        CType(form.Controls(button), Button).PerformClick()
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub ConfirmShowsWaveOfDepthAndPeriod()
+        Using form As New Form1()
+            form.Show()
+            form.Controls("Depth").Text = "10"
+            form.Controls("Period").Text = "8"
+            Press(form, "Button1")
+            Assert.Equal("70.854", form.Controls("Length").Text)
+            Assert.Equal("0.089", form.Controls("Freq").Text)
+            Assert.Equal("8.857", form.Controls("Velocity").Text)
+            Assert.Equal("7.174", form.Controls("Group").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ResetBlanksAllSixBoxes()
+        Using form As New Form1()
+            form.Show()
+            form.Controls("Depth").Text = "2"
+            form.Controls("Period").Text = "10"
+            Press(form, "Button1")
+            Press(form, "Button2")
+            For Each name In {"Depth", "Period", "Length", "Freq", "Velocity", "Group"}
+                Assert.Equal(" ", form.Controls(name).Text)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfirmOnBlankBoxesThrows()
+        Using form As New Form1()
+            form.Show()
+            Press(form, "Button2")
+            Assert.Throws(Of FormatException)(Sub() Press(form, "Button1"))
+        End Using
+    End Sub
+End Class
+End Namespace
