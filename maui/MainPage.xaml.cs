@@ -12,9 +12,12 @@ public partial class MainPage : ContentPage
 	private void Set_Clicked(object sender, EventArgs e)
 	{
 		
-		// Parse throws on blank or non-numeric text, including the space Reset leaves.
-		double valueD = double.Parse(Depth.Text);
-		double valueT = double.Parse(Period.Text);
+		// Blank or non-numeric text, including the space Reset leaves, is reported and not computed.
+		if (!double.TryParse(Depth.Text, out double valueD) || !double.TryParse(Period.Text, out double valueT))
+		{
+			DisplayAlertAsync("輸入錯誤", "水深與週期須為數字", "OK");
+			return;
+		}
 
 		Property2D Regular2 = new Property2D();
 		Regular2.SetParameter(valueD, valueT);

@@ -7,10 +7,12 @@ Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim d_grid As Double
         Dim T_per As Double
-        ' Double.Parse throws on text that is not a number, including the single space Button2
-        ' leaves, and uses the current culture's decimal separator.
-        d_grid = Double.Parse(Depth.Text)
-        T_per = Double.Parse(Period.Text)
+        ' Text that is not a number, including the single space Button2 leaves, is reported and not
+        ' computed; Double.TryParse uses the current culture's decimal separator.
+        If Not Double.TryParse(Depth.Text, d_grid) OrElse Not Double.TryParse(Period.Text, T_per) Then
+            MessageBox.Show("水深與週期須為數字", "輸入錯誤")
+            Exit Sub
+        End If
         Dim oDir As New Dispersion.Property2D
         oDir.SetParameter(d_grid, T_per)
         ' Freq sits beside the k label and shows wavenumber.

@@ -34,11 +34,25 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ConfirmOnBlankBoxesThrows()
-        Using form As New Form1()
+    Public Sub ConfirmOnBlankOrNonNumericBoxesReportsIt()
+        Using form As New Form1(), timer As New Timer With {.Interval = 200}
+            Dim reports = 0
+            AddHandler timer.Tick, Sub()
+                                       For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+                                           reports += 1
+                                           box.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
             form.Show()
             Press(form, "Button2")
-            Assert.Throws(Of FormatException)(Sub() Press(form, "Button1"))
+            Press(form, "Button1")
+            Assert.Equal(1, reports)
+            form.Controls("Depth").Text = "10"
+            form.Controls("Period").Text = "eight"
+            Press(form, "Button1")
+            Assert.Equal(2, reports)
+            Assert.Equal(" ", form.Controls("Length").Text)
         End Using
     End Sub
 End Class

@@ -39,10 +39,15 @@ public class MainPageTests
 	}
 
 	[Fact]
-	public void ConfirmOnBlankEntriesThrows()
+	public void ConfirmOnBlankOrNonNumericEntriesComputesNothing()
 	{
 		var page = MauiHost.Platform.Start();
-		Assert.Throws<FormatException>(() => Press(page, "Button1_Btn"));
+		Press(page, "Button2_Btn");
+		Press(page, "Button1_Btn");
+		Enter(page, "Depth", "10");
+		Enter(page, "Period", "eight");
+		Press(page, "Button1_Btn");
+		Assert.Equal(" ", page.FindByName<Entry>("Length").Text);
 	}
 
 	// Start kh below 1, from 1 to 100, and above 100: Newton's three branches.
