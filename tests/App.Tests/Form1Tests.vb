@@ -1,9 +1,8 @@
 Namespace Dispersion
 Public Class Form1Tests
-    Private Shared Function Press(form As Form1, button As String) As Form1
+    Private Shared Sub Press(form As Form1, button As String)
         CType(form.Controls(button), Button).PerformClick()
-        Return form
-    End Function
+    End Sub
 
     <Fact>
     Public Sub ConfirmShowsWaveOfDepthAndPeriod()
