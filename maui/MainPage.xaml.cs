@@ -1,5 +1,3 @@
-using System.Numerics;
-
 namespace Dispersion;
 
 public partial class MainPage : ContentPage

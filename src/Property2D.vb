@@ -40,7 +40,7 @@ Public Class Property2D
     Public Sub Newton()
         Dim g As Double
         Dim pi2 As Double
-        Dim c2, newx As Double, error_permit As Double, error_perc As Double, deriv As Double
+        Dim c2, newx As Double, error_permit As Double, error_perc As Double
         Dim tanhx As Double, csch As Double, xkstart As Double, k_iter As Double, xx As Double
         pi2 = 6.283185308
         g = 9.8
