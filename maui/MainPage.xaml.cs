@@ -69,15 +69,13 @@ public partial class MainPage : ContentPage
 
 		public void Newton()
 		{
-			// Holds 2π, not π; the wavelength, the phase speed and the deep-water term all depend
-			// on that.
-			double pi = 6.283185308;
+			double twoPi = 6.283185308;
 			double xs, n, eb, f, y, z, x;
 			int kk = 100;
 
 
 			// Deep-water kd, 2πd/L0. Example: d=10, T=8 gives L0≈99.8 m and kd≈0.63.
-			double deepWaterKd = pi * d / (9.8 * T * T / pi);
+			double deepWaterKd = twoPi * d / (9.8 * T * T / twoPi);
 
 			n = 10.0;
 			eb =  0.00001;
@@ -115,8 +113,8 @@ public partial class MainPage : ContentPage
 
 
 			z = x;
-			L = pi * d / z;
-			C = pi * d / T / z;
+			L = twoPi * d / z;
+			C = twoPi * d / T / z;
 			
 			f = 0.5 * (Math.Exp(2.0 * z) - Math.Exp(-2.0 * z));
 			// Cg = C/2·(1 + 2kd/sinh 2kd).

@@ -41,7 +41,7 @@ Public Class Property2D
         Dim g As Double
         Dim pi2 As Double
         Dim c2, newx As Double, error_permit As Double, error_perc As Double
-        Dim tanhx As Double, csch As Double, xkstart As Double, k_iter As Double, xx As Double
+        Dim cothx As Double, sinhx As Double, xkstart As Double, k_iter As Double, xx As Double
         pi2 = 6.283185308
         g = 9.8
         error_permit = 0.00001 : error_perc = 10.0
@@ -55,20 +55,20 @@ Public Class Property2D
             If (xkstart < 1) Then
                 xx = Math.Sqrt(d)
                 While (Math.Abs(error_perc) > error_permit)
-                    csch = 0.5 * (Math.Exp(xx) - Math.Exp(-xx))
-                    tanhx = 0.5 * (Math.Exp(xx) + Math.Exp(-xx)) / (csch)
+                    sinhx = 0.5 * (Math.Exp(xx) - Math.Exp(-xx))
+                    cothx = 0.5 * (Math.Exp(xx) + Math.Exp(-xx)) / (sinhx)
                     ' Newton step on f(x) = x − xkstart·cosh(x)/sinh(x), whose root satisfies
                     ' x·tanh(x) = xkstart; the loop ends once the relative change is at most 1e-5.
-                    newx = xx - (xx - xkstart * tanhx) / (1 + xkstart * (tanhx * tanhx - 1))
+                    newx = xx - (xx - xkstart * cothx) / (1 + xkstart * (cothx * cothx - 1))
                     error_perc = 1 - newx / xx
                     xx = newx
                 End While
             Else
                 xx = xkstart
                 While (Math.Abs(error_perc) > error_permit)
-                    csch = 0.5 * (Math.Exp(xx) - Math.Exp(-xx))
-                    tanhx = 0.5 * (Math.Exp(xx) + Math.Exp(-xx)) / (csch)
-                    newx = xx - (xx - xkstart * tanhx) / (1 + xkstart * (tanhx * tanhx - 1))
+                    sinhx = 0.5 * (Math.Exp(xx) - Math.Exp(-xx))
+                    cothx = 0.5 * (Math.Exp(xx) + Math.Exp(-xx)) / (sinhx)
+                    newx = xx - (xx - xkstart * cothx) / (1 + xkstart * (cothx * cothx - 1))
                     error_perc = 1 - newx / xx
                     xx = newx
                 End While
