@@ -70,8 +70,7 @@ public partial class MainPage : ContentPage
 		public void Newton()
 		{
 			double twoPi = 6.283185308;
-			double xs, n, eb, f, y, z, x;
-			int kk = 100;
+			double xs, n, eb, f, y, x;
 
 
 			// Deep-water kd, 2πd/L0. Example: d=10, T=8 gives L0≈99.8 m and kd≈0.63.
@@ -80,7 +79,7 @@ public partial class MainPage : ContentPage
 			n = 10.0;
 			eb =  0.00001;
 			x = 0.0;
-			if (deepWaterKd > kk)
+			if (deepWaterKd > 100)
 			{
 				x = deepWaterKd;
 			}
@@ -112,14 +111,13 @@ public partial class MainPage : ContentPage
 			}
 
 
-			z = x;
-			L = twoPi * d / z;
-			C = twoPi * d / T / z;
+			L = twoPi * d / x;
+			C = twoPi * d / T / x;
 			
-			f = 0.5 * (Math.Exp(2.0 * z) - Math.Exp(-2.0 * z));
+			f = 0.5 * (Math.Exp(2.0 * x) - Math.Exp(-2.0 * x));
 			// Cg = C/2·(1 + 2kd/sinh 2kd).
-			Cg = C / 2 * (1.0 + 2.0 * z / f);
-			k = z / d;
+			Cg = C / 2 * (1.0 + 2.0 * x / f);
+			k = x / d;
 		}
 	}
 

@@ -41,7 +41,7 @@ Public Class Property2D
         Dim g As Double
         Dim pi2 As Double
         Dim c2, newx As Double, error_permit As Double, error_perc As Double
-        Dim cothx As Double, sinhx As Double, xkstart As Double, k_iter As Double, xx As Double
+        Dim cothx As Double, sinhx As Double, xkstart As Double, xx As Double
         pi2 = 6.283185308
         g = 9.8
         error_permit = 0.00001 : error_perc = 10.0
@@ -74,14 +74,13 @@ Public Class Property2D
                 End While
             End If
         End If
-        k_iter = newx
         ' newx is kd, so L = 2π/k and C = L/T. For xkstart 0.629, kd ≈ 0.887 and L ≈ 70.9 m.
-        L = pi2 * d / k_iter
-        C = pi2 * d / T / k_iter
+        L = pi2 * d / newx
+        C = pi2 * d / T / newx
         ' c2 is sinh(2kd), so Cg/C falls from 1 in shallow water toward 1/2 in deep.
-        c2 = 0.5 * (Math.Exp(2.0 * k_iter) - Math.Exp(-2.0 * k_iter))
-        Cg = C / 2 * (1 + (2 * k_iter) / c2)
-        k = k_iter / d
+        c2 = 0.5 * (Math.Exp(2.0 * newx) - Math.Exp(-2.0 * newx))
+        Cg = C / 2 * (1 + (2 * newx) / c2)
+        k = newx / d
     End Sub
 
 End Class
